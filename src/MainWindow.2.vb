@@ -235,6 +235,10 @@ Partial Public Class MainWindow
         End Using
 
         ' These views take Me, so they are built only after every list above is filled.
+        ' The rows of a ROM loaded before are dropped, so that each row shows once.
+        skillSetList.Clear()
+        lvSkillList.Clear()
+        TrainerViewBindingSource.Clear()
         For i As Integer = 0 To skillCount - 1
             skillSetList.Add(New SkillSet(CUShort(i), Me))
         Next

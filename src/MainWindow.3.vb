@@ -248,6 +248,8 @@ Partial Public Class MainWindow
         romDataPath = String.Empty
         Me.TabControl1.SelectTab(0)
         skillSetList.Clear()
+        ' The grid is told of the emptied list, or it would still read the rows that were there.
+        BindingSource1.ResetBindings(False)
         ToolStripStatusLabel1.Text = "Rom Data Not Loaded."
     End Sub
 
