@@ -241,15 +241,16 @@ Partial Public Class MainWindow
 
     'Close Rom Data
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        ' The moves grid is emptied, and its tab shown, before the tabs are disabled and repainted:
+        ' after a failed load its rows would read move lists that are only partly filled.
+        skillSetList.Clear()
+        BindingSource1.ResetBindings(False)
+        Me.TabControl1.SelectTab(0)
         Me.TabControl1.Enabled = False
         ' With romData set to Nothing, a later Save fails in SaveRomData before any file is
         ' opened, even though romDataPath is empty.
         romData = Nothing
         romDataPath = String.Empty
-        Me.TabControl1.SelectTab(0)
-        skillSetList.Clear()
-        ' The grid is told of the emptied list, or it would still read the rows that were there.
-        BindingSource1.ResetBindings(False)
         ToolStripStatusLabel1.Text = "Rom Data Not Loaded."
     End Sub
 
@@ -427,6 +428,9 @@ Partial Public Class MainWindow
         ' Any grid data error discards everything loaded by closing the ROM. e.Cancel stops the
         ' grid from showing its own exception dialog.
         e.Cancel = True
+        ' The failed edit is dropped first, or emptying the grid would end it again and raise the same
+        ' error without end.
+        CType(sender, DataGridView).CancelEdit()
         ToolStripMenuItem2_Click(ToolStripMenuItem2, EventArgs.Empty)
     End Sub
 
