@@ -37,11 +37,16 @@ Friend Class AddingDataGridView
         BeginEdit(True)
     End Sub
 
-    ''' <summary>The rows are built again with the new item in the new row's place, and the current cell on it.</summary>
+    ''' <summary>
+    ''' The rows are built again with the new item in the new row's place, and the current cell goes
+    ''' back to its column in that row.
+    ''' </summary>
     Private Sub AddItem()
+        Dim column As Integer = CurrentCell.ColumnIndex
         Dim manager As CurrencyManager = CType(BindingContext(DataSource, DataMember), CurrencyManager)
         manager.AddNew()
         manager.EndCurrentEdit()
         CType(DataSource, BindingSource).ResetBindings(False)
+        CurrentCell = Rows(manager.Position).Cells(column)
     End Sub
 End Class

@@ -26,7 +26,9 @@ Friend Class LookupComboBoxCell
         Dim matchProperty As PropertyDescriptor = properties.Find(match, True)
         Dim haveProperty As PropertyDescriptor = properties.Find(have, True)
         For Each item As Object In list
-            If key.Equals(matchProperty.GetValue(item)) Then
+            Dim found As Object = matchProperty.GetValue(item)
+            ' Mono's DataTable keeps an enum column's values as the enum's underlying type.
+            If key.Equals(found) OrElse (TypeOf key Is [Enum] AndAlso found IsNot Nothing AndAlso Convert.ChangeType(key, found.GetType()).Equals(found)) Then
                 Return haveProperty.GetValue(item)
             End If
         Next
@@ -46,6 +48,6 @@ Friend Class LookupComboBoxCell
         If value Is Nothing Then
             Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
         End If
-        Return value
+        Return If(ValueType IsNot Nothing AndAlso ValueType.IsEnum, [Enum].ToObject(ValueType, value), value)
     End Function
 End Class
