@@ -3,9 +3,8 @@ Public Class FrameTests
     <Fact>
     Public Sub OpensInTheNotLoadedState()
         Using w As Window = Open()
-            Assert.False(w.TabControl1.Enabled)
+            AssertNotLoaded(w)
             Assert.Equal(4, w.TabControl1.TabCount)
-            Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
             Assert.Equal(New ToolStripItem() {w.ToolStripMenuItem1, w.ToolStripMenuItem2, w.SaveToolStripMenuItem, w.SaveAsToolStripMenuItem, w.ExitToolStripMenuItem},
                          w.FileToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem)().ToArray())
             Assert.Same(w.VersionToolStripMenuItem, w.HelpToolStripMenuItem.DropDownItems(0))
@@ -17,9 +16,7 @@ Public Class FrameTests
         Using w As Window = Open(NewRom())
             Assert.True(w.TabControl1.Enabled)
             w.ToolStripMenuItem2.PerformClick()
-            Assert.False(w.TabControl1.Enabled)
-            Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
-            Assert.Equal(0, w.DataGridView1.Rows.Count)
+            AssertNotLoaded(w)
         End Using
     End Sub
 

@@ -127,9 +127,7 @@ Public Class RomTests
     Public Sub GridDataErrorClosesTheRom()
         Using w As Window = Open(NewRom())
             Assert.False(Edit(w.DataGridView1, 1, "MightyDataGridViewTextBoxColumn", "strong"))
-            Assert.False(w.TabControl1.Enabled)
-            Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
-            Assert.Equal(0, w.DataGridView1.Rows.Count)
+            AssertNotLoaded(w)
         End Using
     End Sub
 End Class

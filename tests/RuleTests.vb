@@ -59,14 +59,12 @@ Public Class RuleTests
         Using w As Window = Open()
             Assert.Equal({DragDropEffects.None, DragDropEffects.None, DragDropEffects.Copy}, {w.DropEffect(other), w.DropEffect(path, path), w.DropEffect(path)})
             w.Drop(other)
-            Assert.False(w.TabControl1.Enabled)
+            AssertNotLoaded(w)
             w.Drop(path)
             Assert.True(w.TabControl1.Enabled)
             ' An image that ends before the move tables fails to load.
             w.Drop(NewRom(Build().Take(&H100000).ToArray()))
-            Assert.False(w.TabControl1.Enabled)
-            Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
-            Assert.Equal(0, w.DataGridView1.Rows.Count)
+            AssertNotLoaded(w)
         End Using
     End Sub
 

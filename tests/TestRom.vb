@@ -100,6 +100,12 @@ Module TestRom
         Return False
     End Function
 
+    Public Sub AssertNotLoaded(ByVal w As Window)
+        Assert.False(w.TabControl1.Enabled)
+        Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
+        Assert.Equal(0, w.DataGridView1.Rows.Count)
+    End Sub
+
     Public Function Shown(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As String) As Object
         Return grid.Rows(row).Cells(column).FormattedValue
     End Function
