@@ -270,8 +270,8 @@ Partial Public Class MainWindow
 
         Dim dgv As DataGridView = CType(sender, DataGridView)
 
-        ' Strict comparisons skip headers, row 0 and column 0, so those cells get no tooltip.
-        If 0 < e.ColumnIndex AndAlso 0 < e.RowIndex Then
+        ' Headers, at index -1, get no tooltip.
+        If 0 <= e.ColumnIndex AndAlso 0 <= e.RowIndex Then
             e.ToolTipText = dgv.Columns(e.ColumnIndex).ToolTipText
         End If
 

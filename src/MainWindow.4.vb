@@ -431,7 +431,7 @@ Partial Public Class MainWindow
     End Property
     Public Property IsDoubleBattle() As Boolean
       Get
-        Return (Not CBool(Me.Data(&H12)))
+        Return CBool(Me.Data(&H12))
       End Get
       Set(ByVal value As Boolean)
         If value = True Then
@@ -772,15 +772,13 @@ Partial Public Class MainWindow
 
     Public Property Priority() As SByte
       Get
-        ' Negative priorities use the encoding the setter writes, 255 plus the value, and Not
-        ' undoes it. For example, -1 is stored as 254 (0xFE), and Not 0xFE is 1, which gives -1
-        ' again. Stored bytes up to 127 read back as themselves.
-        Return If(Me._viii <= 127, CSByte(Me._viii), CSByte(-(Not Me._viii)))
+        ' A signed byte: bytes up to 127 read back as themselves, and 128 to 255 as the value
+        ' less 256. For example, -1 is stored as 255 (0xFF).
+        Return If(Me._viii <= 127, CSByte(Me._viii), CSByte(CInt(Me._viii) - 256))
       End Get
       Set(ByVal value As SByte)
-        ' -3 is stored as 252. Keep this in step with the getter, which decodes through Not rather
-        ' than by subtracting 256.
-        Me._viii = CByte(If(value < 0, 255 + value, value))
+        ' -3 is stored as 253, 256 plus the value.
+        Me._viii = CByte(If(value < 0, 256 + value, value))
       End Set
     End Property
 

@@ -43,6 +43,7 @@ Public Class RomTests
         g.Rows(1).Cells("ProcFlag3").Value = True
         Assert.True(Edit(g, 1, "SkillGridEffectOffsetColumn", "08123456"))
         w = SaveAndReopen(w, path)
+        Assert.Equal(CByte(&HFF), File.ReadAllBytes(path)(SkillInfo + 12 + 7))
         g = w.DataGridView1
         Assert.Equal({"Punch", "50", "02:飛行", "-1", "MagicCoat", "08123456"},
                      {"skillGridNameColumn", "MightyDataGridViewTextBoxColumn", "SkillGridTypeColumn", "PriorityDataGridViewTextBoxColumn", "ProcessFlag", "SkillGridEffectOffsetColumn"}.Select(Function(c) CStr(Shown(g, 1, c))))
