@@ -1,13 +1,5 @@
 Public Class RomTests
 
-    ''' <summary>Saves the window's ROM, and opens the saved file in a new window.</summary>
-    Private Function SaveAndReopen(ByVal w As Window, ByVal path As String) As Window
-        w.SaveToolStripMenuItem.PerformClick()
-        Assert.Equal("Success! Rom Data Saveing.", w.ToolStripStatusLabel1.Text)
-        w.Dispose()
-        Return Open(path)
-    End Function
-
     <Fact>
     Public Sub OpeningShowsEachRowOnce()
         Dim path As String = NewRom()

@@ -30,10 +30,8 @@ Public Class RuleTests
         ' Move 0 is never put in the table.
         Assert.True(Edit(g, 0, "SkillGridTextPatternColumn", "した！"))
         Assert.Equal("！", Shown(g, 0, "SkillGridTextPatternColumn"))
-        w.SaveToolStripMenuItem.PerformClick()
-        w.Dispose()
-        Assert.Equal({3, 0, 2, 0, 0, 0}, Words(File.ReadAllBytes(path), Patterns, 6))
-        Using again As Window = Open(path)
+        Using again As Window = SaveAndReopen(w, path)
+            Assert.Equal({3, 0, 2, 0, 0, 0}, Words(File.ReadAllBytes(path), Patterns, 6))
             Assert.Equal({"！", "！", "した！", "を　つかった！"}, {0, 1, 2, 3}.Select(Function(r) CStr(Shown(again.DataGridView1, r, "SkillGridTextPatternColumn"))))
         End Using
     End Sub
@@ -41,13 +39,11 @@ Public Class RuleTests
     <Fact>
     Public Sub EggMoveTableEndsRightAfterItsLastRecord()
         Dim path As String = NewRom()
-        Using w As Window = Open(path)
-            w.eggSkillMappingBindingSource.RemoveAt(2)
-            w.SaveToolStripMenuItem.PerformClick()
-        End Using
-        Assert.Equal({20001, 1, 2, 20003, &HFFFF}, Words(File.ReadAllBytes(path), EggMoves, 5))
-        Using w As Window = Open(path)
-            Assert.Equal(2, w.eggSkillMappingBindingSource.Count)
+        Dim w As Window = Open(path)
+        w.eggSkillMappingBindingSource.RemoveAt(2)
+        Using again As Window = SaveAndReopen(w, path)
+            Assert.Equal({20001, 1, 2, 20003, &HFFFF}, Words(File.ReadAllBytes(path), EggMoves, 5))
+            Assert.Equal(2, again.eggSkillMappingBindingSource.Count)
         End Using
     End Sub
 

@@ -100,6 +100,14 @@ Module TestRom
         Return False
     End Function
 
+    ''' <summary>Saves the window's ROM, and opens the saved file in a new window.</summary>
+    Public Function SaveAndReopen(ByVal w As Window, ByVal path As String) As Window
+        w.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal("Success! Rom Data Saveing.", w.ToolStripStatusLabel1.Text)
+        w.Dispose()
+        Return Open(path)
+    End Function
+
     Public Sub AssertNotLoaded(ByVal w As Window)
         Assert.False(w.TabControl1.Enabled)
         Assert.Equal("Rom Data Not Loaded.", w.ToolStripStatusLabel1.Text)
