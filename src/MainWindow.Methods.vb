@@ -377,8 +377,8 @@ Partial Public Class MainWindow
                 ' gives the file offset, so &H8201234 becomes &H201234.
                 offset = CType(lvSkillMappingOffsetList.Item(dollID), Long) - &H8000000L
                 bw.Seek(offset, SeekOrigin.Begin)
-                For Each sms In lvSkillMappingList.Item(dollID)
-                    bw.Write(sms.Data)
+                For Each lvSkill In lvSkillMappingList.Item(dollID)
+                    bw.Write(lvSkill.Data)
                 Next
             Next
 #End Region
@@ -387,7 +387,7 @@ Partial Public Class MainWindow
             ' Egg entries are written contiguously, each header followed by its move codes, with
             ' one terminator after the last.
             bw.Seek(eggSkillMappingOffset, SeekOrigin.Begin)
-            For Each eggSkill In eggSkillMappingOffsetList
+            For Each eggSkill In eggSkillMappingList
                 bw.Write(eggSkill.Data)
                 For Each skill In eggSkill.Skill
                     bw.Write(skill.Code)

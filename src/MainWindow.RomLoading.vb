@@ -100,15 +100,15 @@ Partial Public Class MainWindow
                 ' A zero entry moves on to the next text pattern. A nonzero move code up to 0x1FF
                 ' is mapped to the current pattern, and anything larger stops the table early. A
                 ' duplicate code makes SortedList.Add throw, which aborts the load.
-                Dim patternDataOffset As UInteger = br.ReadUInt16
+                Dim skillCode As UInteger = br.ReadUInt16
 
-                If patternDataOffset = 0 Then
+                If skillCode = 0 Then
                     currentPattern += 1
                 Else
-                    If patternDataOffset > &H1FF Then
+                    If skillCode > &H1FF Then
                         Exit For
                     End If
-                    skillTextPatternList.Add(CUShort(patternDataOffset), CByte(currentPattern))
+                    skillTextPatternList.Add(CUShort(skillCode), CByte(currentPattern))
                 End If
 
             Next
@@ -148,27 +148,27 @@ Partial Public Class MainWindow
 
             '初期必殺技マッピング読込
             br.BaseStream.Seek(eggSkillMappingOffset, SeekOrigin.Begin)
-            eggSkillMappingOffsetList = New List(Of EggSkillData)
+            eggSkillMappingList = New List(Of EggSkillData)
 
-            Dim instructionuint As UInt16 = br.ReadUInt16
+            Dim entry As UInt16 = br.ReadUInt16
 
             ' Each record starts with a header value of 20000 or more. The skill codes below 20000
             ' that follow belong to it. The value that ends one record is kept as the header of
             ' the next one, and 65535 ends the whole table.
             Do
                 'ドーブル読込
-                Dim EggData As New EggSkillData(instructionuint)
-                eggSkillMappingOffsetList.Add(EggData)
+                Dim EggData As New EggSkillData(entry)
+                eggSkillMappingList.Add(EggData)
 
                 Do
                     'スキル読込
-                    instructionuint = br.ReadUInt16
-                    If instructionuint < 20000 Then
-                        EggData.Skill.Add(New SkillData(instructionuint))
+                    entry = br.ReadUInt16
+                    If entry < 20000 Then
+                        EggData.Skill.Add(New SkillData(entry))
                     End If
-                Loop While 20000 > instructionuint 'loop while code is less than 20000
+                Loop While 20000 > entry 'loop while code is less than 20000
                 'read until end of Maps
-            Loop Until instructionuint = 65535
+            Loop Until entry = 65535
 
 
             'トレーナーデータ読込
@@ -246,7 +246,7 @@ Partial Public Class MainWindow
         For i As Integer = 0 To lvSkillMappingList.Count - 1
             lvSkillList.Add(New LvSkillMapping(i, Me))
         Next
-        eggSkillMappingBindingSource.DataSource = eggSkillMappingOffsetList
+        eggSkillMappingBindingSource.DataSource = eggSkillMappingList
 
         For i As Integer = 0 To trainerDataList.Count - 1
             TrainerViewBindingSource.Add(New TrainerView(i, Me))

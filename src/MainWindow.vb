@@ -1128,7 +1128,7 @@ Partial Public Class MainWindow
     Private skillTextPatternList As SortedList(Of UInt16, Byte) = Nothing
     Private lvSkillMappingOffsetList As List(Of UInt32) = Nothing
     Private lvSkillMappingList As List(Of List(Of LvSkillSet)) = Nothing
-    Private eggSkillMappingOffsetList As List(Of EggSkillData) = Nothing
+    Private eggSkillMappingList As List(Of EggSkillData) = Nothing
     Private trainerDataList As List(Of TrainerSet) = Nothing
     ''' <summary>
     ''' Keyed by Integer and sorted, with the same duplicate-key rule as skillTextPatternList.
