@@ -17,7 +17,7 @@ Partial Public Class MainWindow
       Dim result As String = String.Empty
       For Each b As Byte In bytes
         If trim AndAlso b = &HFF Then Exit For
-        result &= cTable(CInt(b))
+        result &= cTable(b)
       Next
       ' The game's line break becomes a Windows line break for the text box. "@" and "^" get a
       ' break after them for display only, and GetBytes strips these again.
@@ -125,19 +125,17 @@ Partial Public Class MainWindow
 
     Public Property TextPattern() As Byte
       Get
-        Dim b As Byte = 0
         If source.skillTextPatternList.ContainsKey(Me.Code) Then
-          b = source.skillTextPatternList(Me.Code)
+          Return source.skillTextPatternList(Me.Code)
         Else
-          b = 4
+          Return 4
         End If
-        Return b
       End Get
       Set(ByVal value As Byte)
         ' The map only holds codes other than 0 with a pattern of 0 to 3. Any other value removes
         ' the entry, and the getter reports a missing entry as 4.
         If value < 4 AndAlso Me.Code <> 0 Then
-          source.skillTextPatternList(CUShort(Me.Code)) = value
+          source.skillTextPatternList(Me.Code) = value
         Else
           If source.skillTextPatternList.ContainsKey(Me.Code) Then
             source.skillTextPatternList.Remove(Me.Code)
@@ -229,7 +227,7 @@ Partial Public Class MainWindow
 
     Public Sub New()
       ' Egg move entries carry their code offset by 20000, so a new entry has code 0.
-      _data = CUShort(20000)
+      _data = dollNoHeader
     End Sub
 
     Public Sub New(ByVal data As UInt16)
@@ -247,12 +245,12 @@ Partial Public Class MainWindow
     Public Property Code() As UShort
       Get
         ' For example, 20005 gives code 5. A stored value below 20000 makes the subtraction
-        ' negative, and CUShort throws OverflowException.
-        Return CUShort(_data - 20000)
+        ' overflow, and it throws OverflowException.
+        Return _data - dollNoHeader
       End Get
       Set(ByVal value As UShort)
         ' Codes above 45535 overflow UShort and throw.
-        _data = CUShort(value + 20000)
+        _data = value + dollNoHeader
       End Set
     End Property
 
@@ -289,22 +287,22 @@ Partial Public Class MainWindow
 
     Public Property Lv() As Byte
       Get
-        Return CType(CType(_data And &HFE00US, UInt16) >> 9, Byte)
+        Return CType((_data And &HFE00US) >> 9, Byte)
       End Get
       Set(ByVal value As Byte)
         ' And binds tighter than Or, so the move bits are kept and the new level is laid over
         ' them. Level bits above the seventh fall off the 16-bit shift.
-        _data = CType(_data And &H1FFUS Or CType(CUShort(value) << 9, UInt16), UInt16)
+        _data = _data And &H1FFUS Or CUShort(value) << 9
       End Set
     End Property
 
     Public Property SkillCode() As UInt16
       Get
-        Return CUShort(_data And &H1FFUS)
+        Return _data And &H1FFUS
       End Get
       Set(ByVal value As UInt16)
         ' Codes above 511 are cut to their low 9 bits, so 513 is stored as 1.
-        _data = CType(_data And &HFE00US Or value And &H1FFUS, UInt16)
+        _data = _data And &HFE00US Or value And &H1FFUS
       End Set
     End Property
   End Class
@@ -386,7 +384,7 @@ Partial Public Class MainWindow
         End If
         ' Item n is little-endian at 0x0A + 2n, so item 2 reads bytes 0x0E and 0x0F.
         Dim result As UInt16 = Me.Data(&HA + 2 * index)
-        result += CType(CUShort(Me.Data(&HB + 2 * index)) << 8, UInt16)
+        result += CUShort(Me.Data(&HB + 2 * index)) << 8
         Return result
       End Get
       Set(ByVal value As UInt16)
@@ -435,9 +433,9 @@ Partial Public Class MainWindow
       End Get
       Set(ByVal value As Boolean)
         If value = True Then
-          Me.Data(&H12) = CByte(1)
+          Me.Data(&H12) = 1
         Else
-          Me.Data(&H12) = CByte(0)
+          Me.Data(&H12) = 0
         End If
       End Set
     End Property
@@ -469,14 +467,10 @@ Partial Public Class MainWindow
         Return result
       End Get
       Set(ByVal value As UInt32)
-        Dim c1 As Byte = CByte(value And &HFFL)
-        Dim c2 As Byte = CByte(((value And &HFF00L) >> 8))
-        Dim c3 As Byte = CByte(((value And &HFF0000L) >> 16))
-        Dim c4 As Byte = CByte(((value And &HFF000000L) >> 24))
-        Me.Data(&H1C) = c1
-        Me.Data(&H1D) = c2
-        Me.Data(30) = c3
-        Me.Data(&H1F) = c4
+        Me.Data(&H1C) = CByte(value And &HFFL)
+        Me.Data(&H1D) = CByte((value And &HFF00L) >> 8)
+        Me.Data(&H1E) = CByte((value And &HFF0000L) >> 16)
+        Me.Data(&H1F) = CByte((value And &HFF000000L) >> 24)
       End Set
     End Property
   End Class
@@ -536,7 +530,7 @@ Partial Public Class MainWindow
     Public Property DollNo() As UInt16
       Get
         Dim result As UInt16 = Me.Data(4)
-        result += CType(CUShort(Me.Data(5)) << 8, UInt16)
+        result += CUShort(Me.Data(5)) << 8
         Return result
       End Get
       Set(ByVal value As UInt16)
@@ -559,7 +553,7 @@ Partial Public Class MainWindow
             Throw New ApplicationException("No Support Type")
         End Select
         Dim result As UInt16 = Me.Data(6 + 2 * index)
-        result += CType(CUShort(Me.Data(7 + 2 * index)) << 8, UInt16)
+        result += CUShort(Me.Data(7 + 2 * index)) << 8
         Return result
       End Get
       Set(ByVal value As UInt16)
@@ -622,12 +616,10 @@ Partial Public Class MainWindow
             Throw New ApplicationException("No Support Type")
         End Select
         Dim result As System.UInt16 = Me.Data(point)
-        result += CType(CUShort(Me.Data(point + 1)) << 8, UInt16)
+        result += CUShort(Me.Data(point + 1)) << 8
         Return result
       End Get
       Set(ByVal value As UInt16)
-        Dim c1 As Byte
-        Dim c2 As Byte
         Dim point As Byte
         Select Case Me.Type
           Case 0, 2
@@ -637,10 +629,8 @@ Partial Public Class MainWindow
           Case Else
             Throw New ApplicationException("No Support Type")
         End Select
-        c1 = CByte(value And &HFF)
-        c2 = CByte((value And &HFF00) >> 8)
-        Me.Data(point) = c1
-        Me.Data(point + 1) = c2
+        Me.Data(point) = CByte(value And &HFF)
+        Me.Data(point + 1) = CByte((value And &HFF00) >> 8)
       End Set
     End Property
   End Class

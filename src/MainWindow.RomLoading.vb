@@ -12,7 +12,7 @@ Partial Public Class MainWindow
 
         Dim files() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
 
-        If files.Length = 1 AndAlso Path.GetExtension(files(0)).ToLower.ToLower = ".gba" Then
+        If files.Length = 1 AndAlso Path.GetExtension(files(0)).ToLower = ".gba" Then
             Try
                 LoadRomData(files(0))
             Catch ex As Exception
@@ -33,7 +33,7 @@ Partial Public Class MainWindow
 
             Dim files() As String = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
 
-            If files.Length = 1 AndAlso Path.GetExtension(files(0)).ToLower.ToLower = ".gba" Then
+            If files.Length = 1 AndAlso Path.GetExtension(files(0)).ToLower = ".gba" Then
                 e.Effect = DragDropEffects.Copy
             End If
 
@@ -163,10 +163,10 @@ Partial Public Class MainWindow
                 Do
                     'スキル読込
                     entry = br.ReadUInt16
-                    If entry < 20000 Then
+                    If entry < dollNoHeader Then
                         EggData.Skill.Add(New SkillData(entry))
                     End If
-                Loop While 20000 > entry 'loop while code is less than 20000
+                Loop While dollNoHeader > entry 'loop while code is less than 20000
                 'read until end of Maps
             Loop Until entry = 65535
 
