@@ -6,7 +6,7 @@ Imports System.Globalization
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
-#Region "label:Method"
+#Region "Method"
 
 #Region "DataGridView value validator"
     ''' <summary>
@@ -358,9 +358,9 @@ Partial Public Class MainWindow
                         bw.Write(skillTextPatternList.Keys(Counter))
                     End If
                 Next
-                ' The cast selects the 2-byte overload, because a bare literal 0 is Integer and
-                ' would write 4 bytes.
-                bw.Write(CType(0, UShort))
+                ' The US suffix selects the 2-byte overload, because a bare literal 0 is Integer
+                ' and would write 4 bytes.
+                bw.Write(0US)
             Next
 #End Region
 
@@ -375,7 +375,7 @@ Partial Public Class MainWindow
             For dollID = 0 To dollCount - 1
                 ' Stored pointers are memory addresses based at &H8000000. Subtracting the base
                 ' gives the file offset, so &H8201234 becomes &H201234.
-                offset = CType(lvSkillMappingOffsetList.Item(dollID), Long) - &H8000000L
+                offset = lvSkillMappingOffsetList.Item(dollID) - &H8000000L
                 bw.Seek(offset, SeekOrigin.Begin)
                 For Each lvSkill In lvSkillMappingList.Item(dollID)
                     bw.Write(lvSkill.Data)
@@ -394,8 +394,8 @@ Partial Public Class MainWindow
                 Next
             Next
 
-            ' UShort cast for a 2-byte &HFFFF, since the bare literal is Integer.
-            bw.Write(CType(&HFFFF, UShort))
+            ' The US suffix gives a 2-byte &HFFFF, since the bare literal is Integer.
+            bw.Write(&HFFFFUS)
 #End Region
 
 #Region "Trainers' Dolls"
